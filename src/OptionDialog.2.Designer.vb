@@ -1,0 +1,67 @@
+Partial Class OptionDialog
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabBasic As System.Windows.Forms.TabPage
+    Friend WithEvents TabSound As System.Windows.Forms.TabPage
+    Friend WithEvents ButtonCancel As System.Windows.Forms.Button
+    Friend WithEvents ButtonOK As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents OpenSoundFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxFriend As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxP As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonP As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxQ As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonQ As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxG As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonG As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxF As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonF As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxMe As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonTP As System.Windows.Forms.Button
+    Friend WithEvents ButtonTQ As System.Windows.Forms.Button
+    Friend WithEvents ButtonTG As System.Windows.Forms.Button
+    Friend WithEvents ButtonTF As System.Windows.Forms.Button
+    Friend WithEvents ButtonTA As System.Windows.Forms.Button
+    Friend WithEvents ButtonA As System.Windows.Forms.Button
+    Friend WithEvents CheckBoxA As System.Windows.Forms.CheckBox
+    Friend WithEvents TextSoundP As System.Windows.Forms.TextBox
+    Friend WithEvents TextSoundQ As System.Windows.Forms.TextBox
+    Friend WithEvents TextSoundG As System.Windows.Forms.TextBox
+    Friend WithEvents TextSoundF As System.Windows.Forms.TextBox
+    Friend WithEvents TextSoundA As System.Windows.Forms.TextBox
+    Friend WithEvents CheckBoxKeyword As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonFriend As System.Windows.Forms.Button
+    Friend WithEvents ButtonTKeyword As System.Windows.Forms.Button
+    Friend WithEvents ButtonTFriend As System.Windows.Forms.Button
+    Friend WithEvents TextSoundKeyword As System.Windows.Forms.TextBox
+    Friend WithEvents TextSoundFriend As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonKeyword As System.Windows.Forms.Button
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents CheckBoxFriendP As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFriendQ As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFriendG As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFriendF As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBoxFriendA As System.Windows.Forms.CheckBox
+    Friend WithEvents TabColor As System.Windows.Forms.TabPage
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents LabelColorSampleA As System.Windows.Forms.Label
+    Friend WithEvents LabelColorSampleP As System.Windows.Forms.Label
+    Friend WithEvents LabelColorSampleQ As System.Windows.Forms.Label
+    Friend WithEvents LabelColorSampleG As System.Windows.Forms.Label
+    Friend WithEvents LabelColorSampleF As System.Windows.Forms.Label
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelColorBoxA As System.Windows.Forms.Label
+    Friend WithEvents LabelColorBoxG As System.Windows.Forms.Label
+    Friend WithEvents LabelColorBoxF As System.Windows.Forms.Label
+    Friend WithEvents LabelColorBoxP As System.Windows.Forms.Label
+    Friend WithEvents LabelColorBoxQ As System.Windows.Forms.Label
+
+End Class
