@@ -206,13 +206,13 @@ Public Class LogFormat
     ''' <remarks></remarks>
     Public Sub New()
         ' With these defaults, ToString() gives "{1:yy/MM/dd HH:mm:ss} {7,-14} ".
-        Me.YearFormatType = Global.YearFormatType.YY
-        Me.MonthFormatType = Global.MonthFormatType.MM
-        Me.DayFormatType = Global.DayFormatType.DD
-        Me.HourFormatType = Global.HourFormatType.HH
-        Me.MinuteFormatType = Global.MinuteFormatType.MM
-        Me.SecondFormatType = Global.SecondFormatType.SS
-        Me.IDFormatType = Global.IDFormatType.IDOnly
+        Me.YearFormatType = YearFormatType.YY
+        Me.MonthFormatType = MonthFormatType.MM
+        Me.DayFormatType = DayFormatType.DD
+        Me.HourFormatType = HourFormatType.HH
+        Me.MinuteFormatType = MinuteFormatType.MM
+        Me.SecondFormatType = SecondFormatType.SS
+        Me.IDFormatType = IDFormatType.IDOnly
         Me.WithID = False
     End Sub
     ''' <summary>

@@ -1,0 +1,4 @@
+Public Enum DayFormatType
+    None
+    DD
+End Enum

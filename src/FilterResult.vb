@@ -1,0 +1,5 @@
+Public Enum FilterResult
+    DoNothing
+    Allow
+    Deny
+End Enum

@@ -1,0 +1,4 @@
+Public Enum HourFormatType
+    None
+    HH
+End Enum

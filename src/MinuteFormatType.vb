@@ -1,0 +1,4 @@
+Public Enum MinuteFormatType
+    None
+    MM
+End Enum

@@ -1,0 +1,3 @@
+Public Enum NpcType
+    None
+End Enum

@@ -1,0 +1,4 @@
+Public Enum PrivateMessageType
+    Send
+    Receive
+End Enum

@@ -1,0 +1,4 @@
+Public Enum SecondFormatType
+    None
+    SS
+End Enum
