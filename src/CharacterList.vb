@@ -1,5 +1,6 @@
 Public Class CharacterList
     Inherits List(Of Character)
+    Implements ICloneable
 
     Public Sub New()
         MyBase.New()
@@ -8,4 +9,11 @@ Public Class CharacterList
     Public Sub New(ByVal collection As IEnumerable(Of Character))
         MyBase.New(collection)
     End Sub
+
+    ''' <summary>
+    ''' A new list of copies of the characters.
+    ''' </summary>
+    Public Function Clone() As Object Implements ICloneable.Clone
+        Return New CharacterList(From c As Character In Me Select CType(c.Clone, Character))
+    End Function
 End Class

@@ -1,0 +1,81 @@
+''' <summary>
+''' Hides the lines of the speakers chosen in NameFilterDialog.
+''' </summary>
+Public Class CharacterNameFilter
+    Implements IFilter
+
+    Public Sub New()
+        MyBase.New()
+        ' Deny filters run at 50, after the allow filters (10).
+        Priority = 50
+        ' Not regular, so FilterList.Clear resets and removes this filter.
+        IsRegular = False
+    End Sub
+
+    Private _Characters As CharacterList = New CharacterList
+    ''' <summary>
+    ''' 非表示にする発言者
+    ''' </summary>
+    Public Property Characters() As CharacterList
+        Get
+            Return _Characters
+        End Get
+        Set(ByVal Value As CharacterList)
+            _Characters = Value
+        End Set
+    End Property
+
+#Region " IFilter メンバ "
+
+    Private _Priority As Integer
+    Private _IsReference As Boolean
+
+    ''' <summary>
+    ''' 優先順位を取得もしくは設定します。
+    ''' </summary>
+    ''' <value>優先順位。</value>
+    ''' <returns>優先順位。</returns>
+    Public Property Priority() As Integer Implements IFilter.Priority
+        Get
+            Return _Priority
+        End Get
+        Set(ByVal Value As Integer)
+            _Priority = Value
+        End Set
+    End Property
+
+    Public Property IsRegular() As Boolean Implements IFilter.IsRegular
+        Get
+            Return _IsReference
+        End Get
+        Set(ByVal Value As Boolean)
+            _IsReference = Value
+        End Set
+    End Property
+
+    ''' <summary>
+    ''' 指定したLogInfoオブジェクトがフィルタに抵触するか否か。
+    ''' 引数にはLogInfoオブジェクトを指定する。
+    ''' </summary>
+    ''' <param name="info">評価するオブジェクト。</param>
+    Public Function Accept(ByVal info As LogInfo) As FilterResult _
+        Implements IFilter.Accept
+
+        ' Speakers are compared by both ID and name, as NameFilterDialog lists them.
+        If Characters.Contains(info.Character) Then
+            Return FilterResult.Deny
+        Else
+            Return FilterResult.DoNothing
+        End If
+    End Function
+
+    ''' <summary>
+    ''' Empties the list of speakers when FilterList.Clear removes this filter.
+    ''' </summary>
+    Public Sub Reset() Implements IFilter.Reset
+        Characters.Clear()
+    End Sub
+
+#End Region
+
+End Class
