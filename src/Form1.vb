@@ -998,7 +998,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub DetectMyName(ByVal inf As LogInfo)
         'プレイヤー名と自分のIDからプレイヤー名を取得
-        If MyName.Equals(String.Empty) AndAlso inf.ID.Equals(MyID) AndAlso Not inf.Name.Equals(LogInfo.DefaultMyName) Then
+        If MyName.Equals(String.Empty) AndAlso Not MyID.Equals(String.Empty) AndAlso inf.ID.Equals(MyID) AndAlso Not inf.Name.Equals(LogInfo.DefaultMyName) Then
             MyName = inf.Name
             ModifyDefaultToMyName(MyName, MyID)
         End If
