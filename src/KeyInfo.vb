@@ -10,7 +10,11 @@ Public Class KeyInfo
     Private Const MOD_CONTROL As Integer = 2
     Private Const MOD_SHIFT As Integer = 4
 
-    Public Property Key As Keys = Keys.None
+    ''' <summary>
+    ''' Space, as OptionDialog's key box shows before a key is chosen; the dialog keeps a key only
+    ''' when HotKeyMap maps it.
+    ''' </summary>
+    Public Property Key As Keys = Keys.Space
     Public Property IsShift As Boolean = False
     Public Property IsCtrl As Boolean = False
     Public Property IsAlt As Boolean = False

@@ -49,6 +49,22 @@ Public Class RichTextBoxEX
     End Property
 
     ''' <summary>
+    ''' 文字列を検索し、見つかった範囲を選択します。
+    ''' </summary>
+    ''' <remarks>
+    ''' Mono's Find returns the index of the hit but leaves the selection where it was, while
+    ''' Windows' RichTextBox selects the hit; here the hit is selected and scrolled into view.
+    ''' </remarks>
+    Public Shadows Function Find(ByVal str As String, ByVal start As Integer, ByVal [end] As Integer, ByVal options As RichTextBoxFinds) As Integer
+        Dim index As Integer = MyBase.Find(str, start, [end], options)
+        If index >= 0 Then
+            Me.Select(index, str.Length)
+            Me.ScrollToCaret()
+        End If
+        Return index
+    End Function
+
+    ''' <summary>
     ''' キャレットの位置を返します。
     ''' </summary>
     ''' <returns>X: 行内の桁、Y: 行番号</returns>
