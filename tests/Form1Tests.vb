@@ -1,5 +1,8 @@
 Imports System.Reflection
 
+' Forms are made on the runner's threads: one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The jobs through the main window, as the program joins them: a shown Form1 over an install dir
 ''' in a temp folder, driven through its controls.

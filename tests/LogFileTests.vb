@@ -1,10 +1,17 @@
 Public Class LogFileTests
-    Private Shared ReadOnly SJIS As Encoding = Encoding.GetEncoding(932)
+    Implements IDisposable
 
-    Private Shared Function WriteLog(ByVal text As String) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "mhflog_" & Guid.NewGuid().ToString("N") & ".txt")
-        File.WriteAllBytes(path, SJIS.GetBytes(text))
-        Return path
+    Private Shared ReadOnly SJIS As Encoding = Encoding.GetEncoding(932)
+    Private ReadOnly _Dir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "logfiletests_" & Guid.NewGuid().ToString("N"))).FullName
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(_Dir, True)
+    End Sub
+
+    Private Function WriteLog(ByVal text As String) As String
+        Dim file As String = Path.Combine(_Dir, "mhflog_" & Guid.NewGuid().ToString("N") & ".txt")
+        IO.File.WriteAllBytes(file, SJIS.GetBytes(text))
+        Return file
     End Function
 
     Private Shared Function ReadAll(ByVal lf As LogFile) As List(Of LogInfo)

@@ -1,9 +1,16 @@
 Public Class LogModelTests
+    Implements IDisposable
+
     Private Shared ReadOnly SJis As Encoding = Encoding.GetEncoding(932)
     Private Const T As String = "2026/12/15 03:10:31" & vbTab
+    Private ReadOnly _Dir As String = Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "logmodeltests_" & Guid.NewGuid().ToString("N"))).FullName
 
-    Private Shared Function WriteLog(ParamArray lines() As String) As String
-        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), "mhflog_" & Guid.NewGuid().ToString("N") & ".txt")
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(_Dir, True)
+    End Sub
+
+    Private Function WriteLog(ParamArray lines() As String) As String
+        Dim path As String = IO.Path.Combine(_Dir, "mhflog_" & Guid.NewGuid().ToString("N") & ".txt")
         File.WriteAllText(path, String.Join(vbCrLf, lines) & vbCrLf, SJis)
         Return path
     End Function
@@ -165,7 +172,7 @@ Public Class LogModelTests
         Assert.Equal({2, 2, 1, 0, 0, 3}, Enumerable.Range(0, 6).Select(Function(p) desc.GetIndexFromPosition(p)).ToArray())
         Assert.Equal(1, desc.GetCountBefore(True, 2))
 
-        Dim path = IO.Path.GetTempFileName()
+        Dim path = IO.Path.Combine(_Dir, "export.txt")
         desc.SaveToFile(path)
         Assert.Equal({"2026/12/15 03:10:31" & vbTab & "Q" & vbTab & "ハンター" & vbTab & "Q",
                       "2026/12/15 03:10:31" & vbTab & "G" & vbTab & "ハンター" & vbTab & "G",
