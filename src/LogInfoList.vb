@@ -83,7 +83,7 @@ Public Class LogInfoList
     ''' <summary>
     ''' The list positions in the order the lines are shown.
     ''' </summary>
-    Private Iterator Function ShownOrder() As IEnumerable(Of Integer)
+    Friend Iterator Function ShownOrder() As IEnumerable(Of Integer)
         If SortType = SortType.DescendingOrder Then
             For i As Integer = Count - 1 To 0 Step -1
                 Yield i

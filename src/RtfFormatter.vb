@@ -92,9 +92,8 @@ Public Class RtfFormatter
         Get
             Dim colors As New List(Of Color)
             Dim lines As New StringBuilder
-            Dim count As Integer = _LogList.Count
-            For n As Integer = 0 To count - 1
-                Dim inf As LogInfo = _LogList(If(_LogList.SortType = SortType.DescendingOrder, count - 1 - n, n))
+            For Each i As Integer In _LogList.ShownOrder()
+                Dim inf As LogInfo = _LogList(i)
                 If Not inf.isFiltered Then lines.Append(FormatLine(inf, colors))
             Next
             Return Header(colors) & lines.ToString() & "}"
