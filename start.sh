@@ -1,9 +1,7 @@
 #!/bin/bash
 # Builds when needed and starts the viewer under Mono, with the stand-ins: the game stand-in
 # writes a live chat log into an install dir, and the Growl stand-in listens on 127.0.0.1:23053.
-# Without an X display it runs on a virtual one (xvfb-run). Under Mono the file watcher's events
-# for the open log do not carry its path (MONO_IOMAP), so the settings it starts with turn on the
-# forced update timer, which rereads the log.
+# Without an X display it runs on a virtual one (xvfb-run).
 set -e
 cd "$(dirname "$0")"
 dotnet build src/FNFUtility.vbproj -nologo -v q
@@ -18,7 +16,6 @@ if [ ! -f "$cfg" ]; then
 <LogViewerConfig>
   <InstallDirPath>$inst/</InstallDirPath>
   <IsReadRegistry>false</IsReadRegistry>
-  <IsForceUpdate>true</IsForceUpdate>
   <FontName>IPAGothic</FontName>
 </LogViewerConfig>
 XML

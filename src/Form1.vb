@@ -173,10 +173,10 @@ Partial Public Class Form1
         End If
 
 
-        ' Only an existing directory replaces the default. The trailing backslash is needed
+        ' Only an existing directory replaces the default. The trailing separator is needed
         ' because every path below is built by concatenation with dirName.
         If tmpInstDirName <> "" AndAlso New IO.DirectoryInfo(tmpInstDirName).Exists = True Then
-            If Not tmpInstDirName.EndsWith("\") Then tmpInstDirName &= "\"
+            If Not tmpInstDirName.EndsWith(IO.Path.DirectorySeparatorChar) Then tmpInstDirName &= IO.Path.DirectorySeparatorChar
             instDirName = tmpInstDirName
         End If
 
@@ -223,7 +223,7 @@ Partial Public Class Form1
         TrayIcon.Visible = False
         TrayIcon.Text = Me.Text
         TrayIcon.ContextMenuStrip = TrayMenu
-        AddHandler TrayIcon.Click, AddressOf TrayIcon_Click
+        AddHandler TrayIcon.MouseClick, AddressOf TrayIcon_Click
         AddHandler TrayIcon.DoubleClick, AddressOf TrayIcon_DoubleClick
 
         'Growlの表示

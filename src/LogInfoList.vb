@@ -34,6 +34,17 @@ Public Class LogInfoList
     End Property
 
     ''' <summary>
+    ''' The entry at a list position; Nothing for a position past the last entry (Count, as
+    ''' GetPositionFromIndex gives for a line below the last one).
+    ''' </summary>
+    Default Public Shadows ReadOnly Property Item(ByVal index As Integer) As LogInfo
+        Get
+            If index >= Count Then Return Nothing
+            Return MyBase.Item(index)
+        End Get
+    End Property
+
+    ''' <summary>
     ''' Marks the entry through the filters and counts its speaker. Notices and SYSTEM lines have
     ''' no speaker.
     ''' </summary>

@@ -106,7 +106,7 @@ Public Class Form1Tests
         Assert.Equal(New Point(30, 40), f.Location)
         Assert.Equal(New Size(500, 350), f.Size)
         ' The install dir of the settings, with the separator that the paths are built on.
-        Assert.Equal(_Inst & "\", f.instDirName)
+        Assert.Equal(_Inst & Path.DirectorySeparatorChar, f.instDirName)
 
         f.Location = New Point(60, 70)
         f.Size = New Size(420, 300)
@@ -143,12 +143,15 @@ Public Class Form1Tests
         Assert.Contains("二行目", Lines()(1))
     End Sub
 
-    <Fact>
-    Public Sub WatchingShowsAppendedLines()
+    ''' <summary>Through the file watcher alone, or with the forced update timer as well.</summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub WatchingShowsAppendedLines(forceUpdate As Boolean)
         WriteLog(Entry("F", "ID01", "はんたー", "一行目"))
         Dim cfg As LogViewerConfig = NewConfig()
         cfg.IsAutoWatch = True
-        cfg.IsForceUpdate = True
+        cfg.IsForceUpdate = forceUpdate
         cfg.UpdateInterval = 100
         Dim f As Form1 = Open(cfg)
         Assert.True(f.ToolButtonFileWatch.Checked)
@@ -160,14 +163,24 @@ Public Class Form1Tests
     <Fact>
     Public Sub ShortMailThatArrivesIsShownAsALine()
         WriteLog(Entry("F", "ID01", "はんたー", "一行目"))
-        Dim f As Form1 = Open()
-        Dim mailDir As String = Path.Combine(_Inst, "ショートメール")
-        File.WriteAllText(Path.Combine(mailDir, "mail1.txt"), String.Join(vbCrLf, "2026/12/15 03:11:00", "ID02", "あいて", "件名", "本文") & vbCrLf, Encoding.GetEncoding(932))
-        ' Under Mono the mail watcher gets no event for a path written with a backslash, so the
-        ' handler it would call is invoked as the watcher does.
-        GetType(Form1).GetMethod("MailWatchCreated", Flags).Invoke(f, {f.MailWatcher, New FileSystemEventArgs(WatcherChangeTypes.Created, mailDir, "mail1.txt")})
-        Assert.Equal(2, Lines().Length)
-        Assert.Contains("本文", Lines()(1))
+        Dim cfg As LogViewerConfig = NewConfig()
+        cfg.IsAutoWatch = True
+        Open(cfg)
+        File.WriteAllText(Path.Combine(_Inst, "ショートメール", "mail1.txt"), String.Join(vbCrLf, "2026/12/15 03:11:00", "ID02", "あいて", "件名", "本文") & vbCrLf, Encoding.GetEncoding(932))
+        Assert.True(PumpUntil(Function() Lines().Length = 2))
+        Assert.Contains("【件名】本文", Lines()(1))
+    End Sub
+
+    <Fact>
+    Public Sub NewLogThatTheGameStartsIsSwitchedTo()
+        WriteLog(Entry("F", "ID01", "はんたー", "古いログ"))
+        Dim cfg As LogViewerConfig = NewConfig()
+        cfg.IsAutoWatch = True
+        Dim f As Form1 = Open(cfg)
+        Dim newLog As String = Path.Combine(_Inst, "チャットログ", "mhflog_20261216.txt")
+        File.WriteAllText(newLog, String.Join(vbCrLf, "MHF-FO ChatLog Start 2026/12/16 03:10:31 Format Version 2.0.0", "", Entry("G", "ID02", "あいて", "新しいログ")) & vbCrLf, Encoding.GetEncoding(932))
+        Assert.True(PumpUntil(Function() f.StatusLabelFileName.Text = newLog AndAlso Lines().Length = 1))
+        Assert.Contains("新しいログ", Lines()(0))
     End Sub
 
     <Fact>
@@ -335,6 +348,32 @@ Public Class Form1Tests
         Dim friend2 As New Character("ID02", "あいて")
         Assert.True(friend2.IsContained(f.Config.Character.FriendCharacters))
         Assert.True(friend2.IsContained(LogViewerConfig.Load(_Cfg).Character.FriendCharacters))
+    End Sub
+
+    <Fact>
+    Public Sub ContextMenuBelowTheLastLineGreysTheCharacterItem()
+        WriteLog(Entry("F", "ID01", "はんたー", "一行目"))
+        Dim f As Form1 = Open()
+        f.RichTextBox1.Select(f.RichTextBox1.TextLength, 0)
+        f.ContextMenuStrip1.Show(f.RichTextBox1, Point.Empty)
+        Assert.False(f.CMenuCharacter.Enabled)
+        f.ContextMenuStrip1.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TrayIconDoubleClickBringsTheWindowBack()
+        Dim f As Form1 = Start(NewConfig())
+        ' Without a window manager nothing minimizes the window: it goes to the tray as
+        ' minimizing with "minimize to tray" on does.
+        GetType(Form1).GetMethod("Form1_TrayIn", Flags).Invoke(f, Nothing)
+        Assert.False(f.Visible)
+        ' Mono's tray window raises a click (MouseUp, then Click with plain EventArgs and
+        ' MouseClick) before the double click.
+        Dim icon As NotifyIcon = DirectCast(GetType(Form1).GetProperty("TrayIcon", Flags).GetValue(f), NotifyIcon)
+        GetType(NotifyIcon).GetMethod("OnMouseUp", Flags).Invoke(icon, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        GetType(NotifyIcon).GetMethod("OnDoubleClick", Flags).Invoke(icon, {EventArgs.Empty})
+        Assert.True(f.Visible)
+        Assert.False(icon.Visible)
     End Sub
 
     <Fact>

@@ -87,8 +87,8 @@ Public Class GameStandIn
         Using writer As New StreamWriter(New FileStream(logPath, FileMode.Create, FileAccess.Write, FileShare.Read), SJIS)
             writer.NewLine = vbCrLf
             writer.AutoFlush = True
-            WriteLine(writer, "MHF-FO ChatLog Start " & Stamp(start) & " Format Version 2.0.0")
-            WriteLine(writer, "--------------------------------")
+            ' The two header lines go out together, as the game writes them.
+            WriteLine(writer, "MHF-FO ChatLog Start " & Stamp(start) & " Format Version 2.0.0" & vbCrLf & "--------------------------------")
 
             For round As Integer = 1 To Rounds
                 For Each entry As String() In Script
