@@ -13,6 +13,11 @@ Module Commons
                                                     System.IO.FileAccess.ReadWrite, _
                                                     System.IO.FileShare.Read)
             result = False
+        Catch notFoundEx As System.IO.FileNotFoundException
+            ' A file or folder that is not there is held by no one.
+            result = False
+        Catch dirNotFoundEx As System.IO.DirectoryNotFoundException
+            result = False
         Catch ioEx As System.IO.IOException
             result = True
         Catch unAuthEx As System.UnauthorizedAccessException

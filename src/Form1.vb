@@ -886,61 +886,69 @@ Partial Public Class Form1
         setBouyomiEnabled(False)
         setGrowlEnabled(False)
 
-        _LogFile.ReadFile()
+        ' A read or parse error still runs the rest of the load, which enables the controls and
+        ' clears the re-entry flag again. The error is thrown once that is done.
+        Dim readError As Exception = Nothing
+        Try
+            _LogFile.ReadFile()
 
-        StatusProgressBar.Value = 0
-        StatusProgressBar.Visible = True
+            StatusProgressBar.Value = 0
+            StatusProgressBar.Visible = True
 
-        Const Delta As Integer = 100
-        Dim P As Integer = _LogFile.Count / Delta '総数の100分の1ごとにプログレスバーを進める
-        Dim Count As Integer = 0
+            Const Delta As Integer = 100
+            Dim P As Integer = _LogFile.Count / Delta '総数の100分の1ごとにプログレスバーを進める
+            Dim Count As Integer = 0
 
-        Dim inf As LogInfo = Nothing
+            Dim inf As LogInfo = Nothing
 
-        If _LogFile.Count > 0 Then
-            RichTextBox1.BeginUpdate()
+            If _LogFile.Count > 0 Then
+                RichTextBox1.BeginUpdate()
 
-            ' Only watcher and timer refreshes produce UpdateType.Auto. FlashWindow ignores every
-            ' other update type.
-            Dim logUpdateType As UpdateType = If(ForceUpdate, UpdateType.Auto, UpdateType.Manual)
+                ' Only watcher and timer refreshes produce UpdateType.Auto. FlashWindow ignores every
+                ' other update type.
+                Dim logUpdateType As UpdateType = If(ForceUpdate, UpdateType.Auto, UpdateType.Manual)
 
-            While _LogFile.HasNext
-                inf = _LogFile.GetLogInfo
-                If inf IsNot Nothing Then
+                While _LogFile.HasNext
+                    inf = _LogFile.GetLogInfo
+                    If inf IsNot Nothing Then
 
 
-                    ' Detecting the player's own name and ID only applies to version 2 logs.
-                    If _LogFile.Version.Major = 2 Then
-                        DetectMyName(inf)
-                    End If
-                    LogList.Add(inf)
+                        ' Detecting the player's own name and ID only applies to version 2 logs.
+                        If _LogFile.Version.Major = 2 Then
+                            DetectMyName(inf)
+                        End If
+                        LogList.Add(inf)
 
-                    If inf.isFiltered = False Then
-                        InsertLine(RichTextBox1, inf, Config.SortType = SortType.DescendingOrder)
-                        ' System lines never raise LogInserted, so they never trigger sound,
-                        ' flashing, speech or notifications.
-                        If Not inf.ChatType = ChatType.SYSTEM Then
-                            If ForceUpdate Or IgnoreFilterUpdate Then
-                                OnLogInserted(New LogEventArgs With {.UpdateType = logUpdateType, .ActiveForm = Form.ActiveForm Is Me, .LogInfo = inf})
+                        If inf.isFiltered = False Then
+                            InsertLine(RichTextBox1, inf, Config.SortType = SortType.DescendingOrder)
+                            ' System lines never raise LogInserted, so they never trigger sound,
+                            ' flashing, speech or notifications.
+                            If Not inf.ChatType = ChatType.SYSTEM Then
+                                If ForceUpdate Or IgnoreFilterUpdate Then
+                                    OnLogInserted(New LogEventArgs With {.UpdateType = logUpdateType, .ActiveForm = Form.ActiveForm Is Me, .LogInfo = inf})
+                                End If
                             End If
                         End If
+
+                        ' Keeps the window responsive on long files; this is why the re-entry guard
+                        ' and the disabled controls are needed.
+                        If Count Mod 1000 = 0 Then Windows.Forms.Application.DoEvents()
+
+                        ' The Maximum check keeps Value from being pushed past the bar's limit.
+                        If Count >= (P * StatusProgressBar.Value) And StatusProgressBar.Value <> StatusProgressBar.Maximum Then
+                            StatusProgressBar.Value += 1
+                        End If
+
+                        inf = Nothing
+                        Count += 1
                     End If
-
-                    ' Keeps the window responsive on long files; this is why the re-entry guard
-                    ' and the disabled controls are needed.
-                    If Count Mod 1000 = 0 Then Windows.Forms.Application.DoEvents()
-
-                    ' The Maximum check keeps Value from being pushed past the bar's limit.
-                    If Count >= (P * StatusProgressBar.Value) And StatusProgressBar.Value <> StatusProgressBar.Maximum Then
-                        StatusProgressBar.Value += 1
-                    End If
-
-                    inf = Nothing
-                    Count += 1
-                End If
-            End While
+                End While
+                RichTextBox1.EndUpdate()
+            End If
+        Catch ex As Exception
             RichTextBox1.EndUpdate()
-        End If
+            readError = ex
+        End Try
 
         If pos <> -1 Then
             RichTextBox1.SetPosition(New Point(0, LogList.GetIndexFromPosition(pos)))
@@ -988,6 +996,7 @@ Partial Public Class Form1
 
         _LogFile.Clear()
         _LogOpend = False
+        If readError IsNot Nothing Then Throw readError
     End Sub
 
     ''' <summary>
@@ -1264,7 +1273,7 @@ Partial Public Class Form1
 
             If OptionDialog.IsMyCharacterChanged Then
                 MyFilter.MyCharacters = Config.Character.MyCharacters
-                needApplyFilters = Config.DontFilterMe
+                needApplyFilters = needApplyFilters OrElse Config.DontFilterMe
             End If
 
             If OptionDialog.IsPartnerCharacterChanged Then
@@ -1282,7 +1291,7 @@ Partial Public Class Form1
 
             If OptionDialog.IsFriendCharacterChanged Then
                 FriendFilter.FriendCharacters = Config.Character.FriendCharacters
-                needApplyFilters = Config.DontFilterFriend
+                needApplyFilters = needApplyFilters OrElse Config.DontFilterFriend
             End If
 
             If OptionDialog.IsDontFilterKeywordChanged Then
@@ -1296,7 +1305,7 @@ Partial Public Class Form1
 
             If OptionDialog.IsKeywordsChanged Then
                 KeyWordFilter.Keywords = Config.Keyword.Keywords
-                needApplyFilters = Config.DontFilterKeyword
+                needApplyFilters = needApplyFilters OrElse Config.DontFilterKeyword
             End If
 
 
@@ -1915,16 +1924,21 @@ Partial Public Class Form1
 
         'たまに、読み込めない
         Dim tmp0 As String = e.FullPath
-        ' Repeats until at least five lines are collected. Read errors are swallowed and retried.
-        ' strings is not cleared between attempts, and every attempt reads from offset 0.
+        ' Reads the whole file again, from a cleared list, until it has five lines: the game may
+        ' still be writing or holding it. Read errors are swallowed and retried. A file that is
+        ' still short after ten tries, a second or so, is not shown.
+        Dim tries As Integer = 0
         Do
+            strings.Clear()
             Try
                 LoadFromFile(tmp0, strings, 0)
             Catch ex As Exception
 
             End Try
-
-        Loop While strings.Count < 5
+            tries += 1
+            If strings.Count < 5 Then Threading.Thread.Sleep(100)
+        Loop While strings.Count < 5 AndAlso tries < 10
+        If strings.Count < 5 Then Exit Sub
 
         Dim inf As New LogInfo(strings(0), strings(1), strings(2), strings(3), strings(4))
         LogList.Add(inf)

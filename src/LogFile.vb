@@ -138,6 +138,11 @@ Public Class LogFile
         ' Clear drops the lines already handed out and resets i, but _Position is kept. Each call
         ' therefore loads only text appended since the previous call.
         Call Me.Clear()
+        ' A version 1 entry whose second line was not written yet is read again with it.
+        If Me.HeldLine IsNot Nothing Then
+            _Lines.Add(Me.HeldLine)
+            Me.HeldLine = Nothing
+        End If
         LoadFromFile(_FileName, _Lines, _Position)
         ' Runs only on the first read that yields lines. The version and the step size inc are
         ' fixed together here: major 1 consumes lines in pairs, any other major one line at a
@@ -180,6 +185,11 @@ Public Class LogFile
             End If
             _Version = New LogFile.LogVersion(log_major, log_minor, log_rev)
         End If
+        ' An odd line left at the end of a version 1 log waits for its second line.
+        If Me.inc = 2 AndAlso (Me.Count - i) Mod 2 = 1 Then
+            Me.HeldLine = _Lines(Me.Count - 1)
+            _Lines.RemoveAt(Me.Count - 1)
+        End If
     End Sub
     ''' <summary>
     ''' コレクションの数
@@ -220,8 +230,8 @@ Public Class LogFile
         Dim l As LogInfo = Nothing
         If Me.HasNext Then
             Try
-                ' Major 1 also reads _Lines(i + 1), so an unpaired last line fails here. Majors
-                ' other than 1 and 2 leave l as Nothing.
+                ' Major 1 also reads _Lines(i + 1); ReadFile holds back an unpaired last line.
+                ' Majors other than 1 and 2 leave l as Nothing.
                 If _Version.Major = 1 Then
                     l = New LogInfo(_Lines(i), _Lines(i + 1))
                 ElseIf _Version.Major = 2 Then
@@ -253,42 +263,50 @@ Public Class LogFile
         Dim enccode As Encoding = Encoding.GetEncoding(932)
         Dim fs As New FileStream(filename, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
         Dim sr As New StreamReader(fs, enccode)
-        ' Resumes at the byte offset reached by the previous read.
-        sr.BaseStream.Position = pos
-        ' Completes the line that was cut off last time with the first line read now.
-        If IsPartial AndAlso sr.Peek() > -1 Then
-            tmp.Add(Me.LastRead & sr.ReadLine)
-        End If
-        Do While sr.Peek() > -1
-            tmp.Add(sr.ReadLine)
-        Loop
-        ' The reader has consumed the whole stream, so this is the end-of-file offset used by the
-        ' next call.
-        pos = sr.BaseStream.Position
-        If tmp.Count > 0 Then
-            'ログファイルが行の中途で終わっているかを調べる
-            'CR+LFで行末となる
-            Dim last(1) As Byte
-            ' A file not ending in CR LF has an incomplete last line. That line is held in
-            ' LastRead and removed from tmp, so it is never parsed half-written. pos is already
-            ' past it, which is why it is kept as text.
-            sr.BaseStream.Seek(-2, SeekOrigin.End)
-            sr.BaseStream.Read(last, 0, 2)
-            If last(0) = 13 AndAlso last(1) = 10 Then
-                IsPartial = False
-            Else
-                'ログが中途で途切れている場合->次回に追加
-                IsPartial = True
-                LastRead = tmp(tmp.Count - 1)
-                tmp.RemoveAt(tmp.Count - 1)
+        ' Closed in Finally, so a failed read or seek does not leave the file open.
+        Try
+            ' Resumes at the byte offset reached by the previous read.
+            sr.BaseStream.Position = pos
+            ' Completes the line that was cut off last time with the first line read now.
+            If IsPartial AndAlso sr.Peek() > -1 Then
+                tmp.Add(Me.LastRead & sr.ReadLine)
             End If
-        End If
-        sr.Close()
+            Do While sr.Peek() > -1
+                tmp.Add(sr.ReadLine)
+            Loop
+            ' The reader has consumed the whole stream, so this is the end-of-file offset used by the
+            ' next call.
+            pos = sr.BaseStream.Position
+            If tmp.Count > 0 Then
+                'ログファイルが行の中途で終わっているかを調べる
+                'CR+LFで行末となる
+                Dim last(1) As Byte
+                ' A file not ending in CR LF has an incomplete last line. That line is held in
+                ' LastRead and removed from tmp, so it is never parsed half-written. pos is already
+                ' past it, which is why it is kept as text.
+                sr.BaseStream.Seek(-2, SeekOrigin.End)
+                sr.BaseStream.Read(last, 0, 2)
+                If last(0) = 13 AndAlso last(1) = 10 Then
+                    IsPartial = False
+                Else
+                    'ログが中途で途切れている場合->次回に追加
+                    IsPartial = True
+                    LastRead = tmp(tmp.Count - 1)
+                    tmp.RemoveAt(tmp.Count - 1)
+                End If
+            End If
+        Finally
+            sr.Close()
+        End Try
         fs = Nothing
         sr = Nothing
         enccode = Nothing
     End Sub
     Private IsPartial As Boolean
+    ''' <summary>
+    ''' The first line of a version 1 entry whose second line is not in the file yet
+    ''' </summary>
+    Private HeldLine As String
     ''' <summary>
     ''' 最後に読んだコンテンツのバッファ
     ''' </summary>

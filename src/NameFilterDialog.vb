@@ -107,8 +107,8 @@ Public Class NameFilterDialogComparer
         Dim ix As Integer = Integer.Parse(itemx.SubItems.Item(Me._column).Text)
         Dim iy As Integer = Integer.Parse(itemy.SubItems.Item(Me._column).Text)
 
-        ' Only 1 or -1 is produced, and Descending flips the sign.
-        Dim nRes As Object = IIf(ix > iy, 1, -1)
+        ' Equal counts compare as 0, and Descending flips the sign.
+        Dim nRes As Object = IIf(ix > iy, 1, IIf(ix < iy, -1, 0))
         If Me.Sorting = Windows.Forms.SortOrder.Descending Then
             nRes *= -1
         End If

@@ -141,6 +141,13 @@ Public Class Form1Tests
         f.ToolButtonRefresh.PerformClick()
         Assert.Equal(2, Lines().Length)
         Assert.Contains("二行目", Lines()(1))
+
+        ' A line that can't be read fails its refresh, not the ones after it.
+        Append("こわれた行")
+        Assert.ThrowsAny(Of Exception)(Sub() f.ToolButtonRefresh.PerformClick())
+        Append(Entry("F", "ID01", "はんたー", "三行目"))
+        f.ToolButtonRefresh.PerformClick()
+        Assert.Equal(3, Lines().Length)
     End Sub
 
     ''' <summary>Through the file watcher alone, or with the forced update timer as well.</summary>
@@ -169,14 +176,32 @@ Public Class Form1Tests
         File.WriteAllText(Path.Combine(_Inst, "ショートメール", "mail1.txt"), String.Join(vbCrLf, "2026/12/15 03:11:00", "ID02", "あいて", "件名", "本文") & vbCrLf, Encoding.GetEncoding(932))
         Assert.True(PumpUntil(Function() Lines().Length = 2))
         Assert.Contains("【件名】本文", Lines()(1))
+
+        ' A mail whose last lines come a little later, then one that stays empty.
+        Dim mail2 As String = Path.Combine(_Inst, "ショートメール", "mail2.txt")
+        File.WriteAllText(mail2, String.Join(vbCrLf, "2026/12/15 03:12:00", "ID02", "あいて") & vbCrLf, Encoding.GetEncoding(932))
+        Threading.Tasks.Task.Run(Sub()
+                                     Threading.Thread.Sleep(300)
+                                     File.AppendAllText(mail2, "件名2" & vbCrLf & "本文2" & vbCrLf, Encoding.GetEncoding(932))
+                                 End Sub)
+        Assert.True(PumpUntil(Function() Lines().Length = 3))
+        Assert.Contains("【件名2】本文2", Lines()(2))
+        File.WriteAllText(Path.Combine(_Inst, "ショートメール", "mail3.txt"), "")
+        File.WriteAllText(Path.Combine(_Inst, "ショートメール", "mail4.txt"), String.Join(vbCrLf, "2026/12/15 03:13:00", "ID02", "あいて", "件名4", "本文4") & vbCrLf, Encoding.GetEncoding(932))
+        Assert.True(PumpUntil(Function() Lines().Length = 4))
+        Assert.Contains("【件名4】本文4", Lines()(3))
     End Sub
 
-    <Fact>
-    Public Sub NewLogThatTheGameStartsIsSwitchedTo()
+    ''' <summary>The old log left unlocked, or no longer there.</summary>
+    <Theory>
+    <InlineData(False)>
+    <InlineData(True)>
+    Public Sub NewLogThatTheGameStartsIsSwitchedTo(oldLogRemoved As Boolean)
         WriteLog(Entry("F", "ID01", "はんたー", "古いログ"))
         Dim cfg As LogViewerConfig = NewConfig()
         cfg.IsAutoWatch = True
         Dim f As Form1 = Open(cfg)
+        If oldLogRemoved Then File.Delete(_Log)
         Dim newLog As String = Path.Combine(_Inst, "チャットログ", "mhflog_20261216.txt")
         File.WriteAllText(newLog, String.Join(vbCrLf, "MHF-FO ChatLog Start 2026/12/16 03:10:31 Format Version 2.0.0", "", Entry("G", "ID02", "あいて", "新しいログ")) & vbCrLf, Encoding.GetEncoding(932))
         Assert.True(PumpUntil(Function() f.StatusLabelFileName.Text = newLog AndAlso Lines().Length = 1))
@@ -198,11 +223,15 @@ Public Class Form1Tests
     Public Sub SpeakerFilterHidesTheCheckedSpeaker()
         WriteLog(Entry("F", "ID01", "はんたー", "ふぃーるど"), Entry("G", "ID02", "あいて", "ぎるど"))
         Dim f As Form1 = Open()
+        Dim tie As Integer = -1
         Answer(Of NameFilterDialog)(Sub(dlg)
+                                        ' Both speakers have one line: an even count.
+                                        tie = dlg.ListView1.ListViewItemSorter.Compare(dlg.ListView1.Items(0), dlg.ListView1.Items(1))
                                         dlg.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "あいて").Checked = True
                                         dlg.ButtonOK.PerformClick()
                                     End Sub)
         f.ToolButtonNameFilter.PerformClick()
+        Assert.Equal(0, tie)
         Assert.True(f.ToolButtonNameFilter.Checked)
         Assert.Single(Lines())
         Assert.Contains("ふぃーるど", Lines()(0))
@@ -265,7 +294,11 @@ Public Class Form1Tests
     <Fact>
     Public Sub OptionsOkSavesAndAppliesTheSettings()
         WriteLog(Entry("F", "ID01", "はんたー", "一行目"), Entry("G", "ID02", "あいて", "二行目"))
-        Dim f As Form1 = Open()
+        Dim cfg As LogViewerConfig = NewConfig()
+        cfg.Character.MyCharacters.Add(New Character("ID01", "はんたー"))
+        cfg.DontFilterMe = False
+        cfg.DontFilterFriend = False
+        Dim f As Form1 = Open(cfg)
         Answer(Of OptionDialog)(Sub(dlg)
                                     dlg.CheckInsertLogTop.Checked = True
                                     dlg.ButtonOK.PerformClick()
@@ -274,6 +307,17 @@ Public Class Form1Tests
         Assert.Equal(SortType.DescendingOrder, f.Config.SortType)
         Assert.Equal(SortType.DescendingOrder, LogViewerConfig.Load(_Cfg).SortType)
         Assert.Contains("二行目", Lines()(0))
+
+        ' Own lines let through the channel filter, with the friends changed at the same OK.
+        f.ToolButtonFilterF.PerformClick()
+        Assert.Single(Lines())
+        Answer(Of OptionDialog)(Sub(dlg)
+                                    dlg.CheckBoxDontFilterMe.Checked = True
+                                    dlg.ListFriendCharacter.Items.Add(New ListViewItem("ふれんど") With {.Tag = New Character("ID09", "ふれんど")})
+                                    dlg.ButtonOK.PerformClick()
+                                End Sub)
+        f.ToolButtonOption.PerformClick()
+        Assert.Equal(2, Lines().Length)
     End Sub
 
     <Fact>

@@ -45,6 +45,15 @@ Public Class LogFileTests
         Assert.Equal(2, list.Count)
         Assert.Equal(ChatType.G, list(1).ChatType)
         Assert.Equal("に", list(1).Contents)
+
+        ' An entry whose second line is not written yet waits for it.
+        File.AppendAllText(path, "2026/12/15 03:10:42" & vbTab & "H" & vbTab & "ij90kl12" & vbTab & "ランサー" & vbCrLf, SJIS)
+        Assert.Empty(ReadAll(lf))
+        File.AppendAllText(path, "さん" & vbCrLf, SJIS)
+        list = ReadAll(lf)
+        Assert.Single(list)
+        Assert.Equal("ランサー", list(0).Name)
+        Assert.Equal("さん", list(0).Contents)
     End Sub
 
     <Fact>
