@@ -49,7 +49,7 @@ Partial Public Class Form1
     Private Const regKey64 As String = "SOFTWARE\Wow6432Node\CAPCOM\Monster Hunter Frontier Online"
     Private Const regName As String = "InstDir"
 
-    Private ConfigPath As Object = My.Application.Info.DirectoryPath.ToString
+    Private ConfigPath As Object = My.Application.Info.DirectoryPath
     Private Const ConfigName As String = "mhf_logview.cfg"
 
     Private fileReadPosition As Long = 0
@@ -277,7 +277,7 @@ Partial Public Class Form1
 
         If Config.AutoLoadActiveLog AndAlso (New IO.DirectoryInfo(instDirName & dirName)).Exists Then
             Dim readNum As Integer = 10
-            Dim pattern As String = String.Format("mhflog_*.txt", "")
+            Dim pattern As String = "mhflog_*.txt"
             Dim files() As String = IO.Directory.GetFiles(instDirName & dirName, pattern)
 
             ' Checks at most readNum + 1 entries from the end of GetFiles' list, e.g. 30 files
@@ -1560,7 +1560,7 @@ Partial Public Class Form1
 
         Dim CurrentLine As Integer = RichTextBox1.GetCurrentLineNumber()
         Dim Position As Integer = LogList.GetPositionFromIndex(CurrentLine)
-        Return DirectCast(LogList.Item(Position), LogInfo)
+        Return LogList.Item(Position)
     End Function
 
     Private Function getRegistry(ByVal key As String, ByVal valueName As String) As String
@@ -1586,9 +1586,8 @@ Partial Public Class Form1
         ' Len of five Int32 fields is 20 bytes. Field order and widths in FLASHWINFO must match
         ' what FlashWindowEx expects.
         uInfo.cbSize = Len(uInfo)
-        ' 15 is FLASH_ALL (3) Or FLASH_TIMERNOFG (12): caption and taskbar flash until the window
-        ' comes to the foreground.
-        uInfo.dwFlags = 15
+        ' Caption and taskbar flash until the window comes to the foreground.
+        uInfo.dwFlags = FLASH_ALL Or FLASH_TIMERNOFG
         uInfo.hWnd = hWnd
         uInfo.uCount = 10
         uInfo.dwTimeout = 500
@@ -1599,8 +1598,8 @@ Partial Public Class Form1
     Private Sub NoFlashWindow(ByVal hWnd As IntPtr)
         Dim uInfo As FLASHWINFO = Nothing
         uInfo.cbSize = Len(uInfo)
-        ' FLASH_STOP: stops any flashing and returns the window to its normal state.
-        uInfo.dwFlags = 0
+        ' Stops any flashing and returns the window to its normal state.
+        uInfo.dwFlags = FLASH_STOP
         uInfo.hWnd = hWnd
         FlashWindowEx(uInfo)
         uInfo = Nothing
@@ -1824,12 +1823,12 @@ Partial Public Class Form1
     Private Sub ApplyFilter()
 
         Dim P As Point = RichTextBox1.GetPosition()
-        ' l0 is the caret's position in LogList. Subtracting the count before l0 leaves P.Y as an
-        ' offset that survives reapplying the filters.
-        Dim l0 As Integer = LogList.GetPositionFromIndex(P.Y)
+        ' caretPosition is the caret's position in LogList. Subtracting the count before it leaves
+        ' P.Y as an offset that survives reapplying the filters.
+        Dim caretPosition As Integer = LogList.GetPositionFromIndex(P.Y)
 
         '選択位置の現在位置の計算
-        P.Y -= LogList.GetCountBefore(False, l0)
+        P.Y -= LogList.GetCountBefore(False, caretPosition)
 
         For Each filter As IFilter In TmpAddFilters
             LogList.AddFilter(filter)
@@ -1841,7 +1840,7 @@ Partial Public Class Form1
 
         LogList.ReapplyFilter()
 
-        P.Y += LogList.GetCountBefore(False, l0)
+        P.Y += LogList.GetCountBefore(False, caretPosition)
 
         RichTextBox1.BeginUpdate()
         RichTextBox1.Rtf = Formatter.RTF
@@ -1923,7 +1922,6 @@ Partial Public Class Form1
 
 
         'たまに、読み込めない
-        Dim tmp0 As String = e.FullPath
         ' Reads the whole file again, from a cleared list, until it has five lines: the game may
         ' still be writing or holding it. Read errors are swallowed and retried. A file that is
         ' still short after ten tries, a second or so, is not shown.
@@ -1931,7 +1929,7 @@ Partial Public Class Form1
         Do
             strings.Clear()
             Try
-                LoadFromFile(tmp0, strings, 0)
+                LoadFromFile(e.FullPath, strings, 0)
             Catch ex As Exception
 
             End Try
@@ -2005,7 +2003,7 @@ Partial Public Class Form1
         Dim str As String = String.Empty
         Dim inf As LogInfo = Nothing
         For i As Integer = p_start To p_end Step p_step
-            inf = DirectCast(LogList.Item(i), LogInfo)
+            inf = LogList.Item(i)
             If inf.isFiltered OrElse inf.IsMessage Then
                 Continue For
             End If
@@ -2067,7 +2065,7 @@ Partial Public Class Form1
         Dim str As String = String.Empty
         Dim inf As LogInfo = Nothing
         For i As Integer = p_start To p_end Step p_step
-            inf = DirectCast(LogList.Item(i), LogInfo)
+            inf = LogList.Item(i)
             If inf.isFiltered Then
                 Continue For
             End If
