@@ -15,7 +15,7 @@ Public Class FieldChatFilter
 #Region " IFilter メンバ "
 
     Private _Priority As Integer
-    Private _IsReference As Boolean
+    Private _IsRegular As Boolean
 
     ''' <summary>
     ''' 優先順位を取得もしくは設定します。
@@ -33,10 +33,10 @@ Public Class FieldChatFilter
 
     Public Property IsRegular() As Boolean Implements IFilter.IsRegular
         Get
-            Return _IsReference
+            Return _IsRegular
         End Get
         Set(ByVal Value As Boolean)
-            _IsReference = Value
+            _IsRegular = Value
         End Set
     End Property
 
