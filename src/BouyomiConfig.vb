@@ -64,7 +64,6 @@ Public Class BouyomiConfig
 
 
     Public Function Clone() As Object Implements System.ICloneable.Clone
-        Dim newObj As New BouyomiConfig
         Dim newConfig As BouyomiConfig = CType(Me.MemberwiseClone(), BouyomiConfig)
         ' MemberwiseClone alone would leave both configs sharing one dictionary. A new one built
         ' with the same comparer keeps key matching unchanged. Entries are copied, but the

@@ -25,7 +25,7 @@ Public Class LogDialogComparer
         For i As Integer = 0 To _column.Length - 1
             ' String.Compare(String, String) is culture-sensitive, not ordinal. An index past an
             ' item's subitems throws.
-            compareResult = [String].Compare(x.SubItems(_column(i)).Text, y.SubItems(_column(i)).Text)
+            compareResult = String.Compare(x.SubItems(_column(i)).Text, y.SubItems(_column(i)).Text)
             If compareResult <> 0 Then
                 Exit For
             End If

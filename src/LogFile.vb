@@ -122,7 +122,7 @@ Public Class LogFile
     Public Sub New(ByVal fileName As String)
         Me._FileName = fileName
         Me._Version = Nothing
-        Me.i = 0
+        Me.index = 0
         Me._Position = 0
         Me._Lines = New List(Of String)
         Me.IsPartial = False
@@ -135,8 +135,8 @@ Public Class LogFile
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub ReadFile()
-        ' Clear drops the lines already handed out and resets i, but _Position is kept. Each call
-        ' therefore loads only text appended since the previous call.
+        ' Clear drops the lines already handed out and resets index, but _Position is kept.
+        ' Each call therefore loads only text appended since the previous call.
         Call Me.Clear()
         ' A version 1 entry whose second line was not written yet is read again with it.
         If Me.HeldLine IsNot Nothing Then
@@ -170,7 +170,7 @@ Public Class LogFile
                 End Try
 
                 'MHFログヘッダの情報は不要->除去
-                i += 2
+                index += 2
             Else
                 ' Files without such a header are treated as version 1.0.0.
                 log_major = 1
@@ -186,7 +186,7 @@ Public Class LogFile
             _Version = New LogFile.LogVersion(log_major, log_minor, log_rev)
         End If
         ' An odd line left at the end of a version 1 log waits for its second line.
-        If Me.inc = 2 AndAlso (Me.Count - i) Mod 2 = 1 Then
+        If Me.inc = 2 AndAlso (Me.Count - index) Mod 2 = 1 Then
             Me.HeldLine = _Lines(Me.Count - 1)
             _Lines.RemoveAt(Me.Count - 1)
         End If
@@ -207,18 +207,18 @@ Public Class LogFile
     ''' </summary>
     ''' <remarks></remarks>
     Public Sub Clear()
-        Me.i = 0
+        Me.index = 0
         Me._Lines = Nothing
         Me._Lines = New List(Of String)
     End Sub
-    Private i As Integer
+    Private index As Integer
     ''' <summary>
     ''' 読み込み終了->FALSE
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function HasNext() As Boolean
-        Return Me._Lines.Count > i
+        Return Me._Lines.Count > index
     End Function
     Private inc As Integer = -1
     ''' <summary>
@@ -230,21 +230,21 @@ Public Class LogFile
         Dim l As LogInfo = Nothing
         If Me.HasNext Then
             Try
-                ' Major 1 also reads _Lines(i + 1); ReadFile holds back an unpaired last line.
+                ' Major 1 also reads _Lines(index + 1); ReadFile holds back an unpaired last line.
                 ' Majors other than 1 and 2 leave l as Nothing.
                 If _Version.Major = 1 Then
-                    l = New LogInfo(_Lines(i), _Lines(i + 1))
+                    l = New LogInfo(_Lines(index), _Lines(index + 1))
                 ElseIf _Version.Major = 2 Then
-                    l = New LogInfo(_Lines(i))
+                    l = New LogInfo(_Lines(index))
                 End If
             Catch ex As Exception
                 If Not Me.IgnoreError Then
-                    Throw New Exception(String.Format("ログの分解に失敗しました。: ""{0}""", _Lines(i)))
+                    Throw New Exception(String.Format("ログの分解に失敗しました。: ""{0}""", _Lines(index)))
                 End If
             End Try
             ' Advances even after an ignored failure, so a bad entry is not retried and Nothing is
             ' returned for it.
-            i += inc
+            index += inc
         End If
 
         Return l

@@ -123,73 +123,73 @@ Public Class LogFormat
     Public Property DateTimeLength() As Integer
         Get
 
-            ' Width of the prefix ToString builds. m1 counts the date part and m2 the time part,
-            ' each with its own separators ("yyyy/" is 5, "/dd" is 3, "HH:" is 3, ":ss" is 3).
+            ' Width of the prefix ToString builds. width counts the date part and timeWidth the time
+            ' part, each with its own separators ("yyyy/" is 5, "/dd" is 3, "HH:" is 3, ":ss" is 3).
             ' Example: YYYY, MM, DD, HH, MM, SS gives 10 + 1 + 8 + 1 = 20, and IDOnly makes it 35.
-            Dim m1 As Integer = 0
-            Dim m2 As Integer = 0
+            Dim width As Integer = 0
+            Dim timeWidth As Integer = 0
             '年
             Select Case Me.YearFormatType
                 Case YearFormatType.YYYY
-                    m1 += 5
+                    width += 5
                 Case YearFormatType.YY
-                    m1 &= 3
+                    width += 3
                 Case YearFormatType.None
             End Select
             '月
             Select Case Me.MonthFormatType
                 Case MonthFormatType.MM
-                    m1 += 2
+                    width += 2
                 Case MonthFormatType.None
             End Select
             '日
             Select Case Me.DayFormatType
                 Case DayFormatType.DD
-                    m1 += 3
+                    width += 3
                 Case DayFormatType.None
             End Select
             '時
             Select Case Me.HourFormatType
                 Case HourFormatType.HH
-                    m2 += 3
+                    timeWidth += 3
                 Case HourFormatType.None
             End Select
             '分
             Select Case Me.MinuteFormatType
                 Case MinuteFormatType.MM
-                    m2 += 2
+                    timeWidth += 2
                 Case MinuteFormatType.None
             End Select
             '秒
             Select Case Me.SecondFormatType
                 Case SecondFormatType.SS
-                    m2 += 3
+                    timeWidth += 3
                 Case SecondFormatType.None
             End Select
             ' Counts the single space between date and time, which ToString emits only when both
             ' parts are present.
-            If m1 <> 0 AndAlso m2 <> 0 Then
-                m1 += 1 '" "分
+            If width <> 0 AndAlso timeWidth <> 0 Then
+                width += 1 '" "分
             End If
-            If m2 <> 0 Then
-                m1 += m2
+            If timeWidth <> 0 Then
+                width += timeWidth
             End If
             ' Counts the space after "}" in ToString. Nothing is added when no date or time part
             ' is on, because ToString then drops the whole field.
-            If m1 > 0 Then
-                m1 += 1 'ログタイムとの空白文字　予備のタイムフォーマット用
+            If width > 0 Then
+                width += 1 'ログタイムとの空白文字　予備のタイムフォーマット用
             End If
 
             ' Counts the padded name field plus its trailing space: "{n,-14} " is 15 and "{n,-22}
             ' " is 23. Any other IDFormatType adds nothing.
             Select Case Me.IDFormatType
                 Case IDFormatType.IDOnly
-                    m1 += 15 '桁数15 "{0,-14} "
+                    width += 15 '桁数15 "{0,-14} "
                 Case IDFormatType.NameWithID
-                    m1 += 23 '名前の桁数9char+ID14char数字16文字 "{9,-22} "
+                    width += 23 '名前の桁数9char+ID14char数字16文字 "{9,-22} "
             End Select
 
-            Return m1
+            Return width
         End Get
         Set(ByVal value As Integer)
             Me._DateTimeLength = value
@@ -352,9 +352,8 @@ Public Class LogFormat
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function Clone() As Object Implements System.ICloneable.Clone
-        Dim lf As New LogFormat
         ' A shallow copy is enough because every field is an enum, Integer or Boolean, so the
         ' clone shares nothing with the original.
-        Return DirectCast(Me.MemberwiseClone, LogFormat)
+        Return Me.MemberwiseClone()
     End Function
 End Class

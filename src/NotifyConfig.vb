@@ -64,7 +64,6 @@ Public Class NotifyConfig
     End Property
 
     Public Function Clone() As Object Implements System.ICloneable.Clone
-        Dim newObj As New NotifyConfig
         Dim newNotify As NotifyConfig = CType(Me.MemberwiseClone(), NotifyConfig)
         ' MemberwiseClone copies only the reference to Growl, so without a new GrowlConfig, edits
         ' to the copy would reach the original. Each GrowlConfig field is copied by hand, so a

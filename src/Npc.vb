@@ -9,7 +9,7 @@ Public Class Npc
             Return _ID
         End Get
         Set(ByVal Value As String)
-            _ID = CStr(Value)
+            _ID = Value
         End Set
     End Property
 
@@ -20,7 +20,7 @@ Public Class Npc
             Return _Name
         End Get
         Set(ByVal Value As String)
-            _Name = CStr(Value)
+            _Name = Value
         End Set
     End Property
 
@@ -34,7 +34,7 @@ Public Class Npc
             Return _Type
         End Get
         Set(ByVal Value As NpcType)
-            _Type = CType(Value, NpcType)
+            _Type = Value
         End Set
     End Property
 
