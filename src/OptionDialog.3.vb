@@ -159,14 +159,6 @@ Partial Public Class OptionDialog
     ' 保存
     Private Sub ButtonOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOK.Click
 
-        Dim lktmp As New KeyInfo
-        ' The key comes from TextBox1.Tag, not from its text. A Tag of Nothing converts to
-        ' Keys.None.
-        lktmp.Key = CType(TextBox1.Tag, Keys)
-        lktmp.IsShift = CheckBoxShift.Checked
-        lktmp.IsCtrl = CheckBoxCtrl.Checked
-        lktmp.IsAlt = CheckBoxAlt.Checked
-
         DialogResult = DialogResult.OK
         Me.Close()
     End Sub

@@ -11,23 +11,23 @@ Partial Public Class OptionDialog
 
 		With config
 			' source
-			Dim cccl = New CharacterList
-			Dim ccfl = New CharacterList
-			Dim ccpl = New CharacterList
+			Dim myCharacters = New CharacterList
+			Dim friendCharacters = New CharacterList
+			Dim partnerCharacters = New CharacterList
 			' Each row's Tag must hold a Character; DirectCast throws for any other type.
 			For Each lvi As ListViewItem In ListMyCharacter.Items
-				cccl.Add(DirectCast(lvi.Tag, Character))
+				myCharacters.Add(DirectCast(lvi.Tag, Character))
 			Next
 			For Each lvi As ListViewItem In ListFriendCharacter.Items
-				ccfl.Add(DirectCast(lvi.Tag, Character))
+				friendCharacters.Add(DirectCast(lvi.Tag, Character))
 			Next
 			For Each lvi As ListViewItem In ListPartnerCharacter.Items
-				ccpl.Add(DirectCast(lvi.Tag, Character))
+				partnerCharacters.Add(DirectCast(lvi.Tag, Character))
 			Next
 			With .Character
-				.MyCharacters = cccl
-				.FriendCharacters = ccfl
-				.PartnerCharacters = ccpl
+				.MyCharacters = myCharacters
+				.FriendCharacters = friendCharacters
+				.PartnerCharacters = partnerCharacters
 			End With
 			.AutoLoadActiveLog = Me.CheckAutoLoadActiveLog.Checked
 			.AutoReloadActiveLog = Me.CheckAutoReloadActiveLog.Checked
@@ -55,7 +55,7 @@ Partial Public Class OptionDialog
 			.Opacity = CDbl(Me.UpDownOpacity.Value / 100D)
 
 			'loglist
-			.SortType = CType(If(Me.CheckInsertLogTop.Checked, 1, 0), SortType)
+			.SortType = If(Me.CheckInsertLogTop.Checked, SortType.DescendingOrder, SortType.AscendingOrder)
 			.DontFilterMe = Me.CheckBoxDontFilterMe.Checked
 			.DontFilterFriend = Me.CheckBoxDontFilterFriend.Checked
 			.DontFilterKeyword = Me.CheckBoxDontFilterKeyword.Checked
@@ -588,8 +588,8 @@ Partial Public Class OptionDialog
 	Private Sub EditKeyword()
 		If Me.ListKeyword.SelectedItems.Count > 0 Then
 			' Only the first selected row is edited.
-			Dim ltevi = Me.ListKeyword.SelectedItems(0)
-			Dim i As Integer = ltevi.Index
+			Dim sitem = Me.ListKeyword.SelectedItems(0)
+			Dim i As Integer = sitem.Index
 			Dim lvi As ListViewItem = Me.ListKeyword.Items(i)
 			Dim k As Keyword = DirectCast(lvi.Tag, Keyword)
 			Using kw As New KeywordDialog

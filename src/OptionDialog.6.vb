@@ -23,7 +23,7 @@ Partial Public Class OptionDialog
 	''' </summary>
 	Private Sub ListKeyword_ItemCheck(sender As Object, e As ItemCheckEventArgs) Handles ListKeyword.ItemCheck
 		If _DoubleClick Then
-			e.NewValue = CType(If(e.NewValue = CheckState.Checked, CheckState.Unchecked, CheckState.Checked), Windows.Forms.CheckState)
+			e.NewValue = If(e.NewValue = CheckState.Checked, CheckState.Unchecked, CheckState.Checked)
 		End If
 	End Sub
 
@@ -208,7 +208,7 @@ Partial Public Class OptionDialog
 		End If
 	End Sub
 
-	Private Sub MenuMyCharacterEdit_Click(sender As Object, e As EventArgs) Handles MenuMyCharacterEdit.Click, MenuFriendCharacterEdit.Click, MenuPartnerCharacterEdit.Click
+	Private Sub MenuCharacterEdit_Click(sender As Object, e As EventArgs) Handles MenuMyCharacterEdit.Click, MenuFriendCharacterEdit.Click, MenuPartnerCharacterEdit.Click
 		If sender Is MenuMyCharacterEdit Then
 			EditCharacter(ListMyCharacter)
 		ElseIf sender Is MenuFriendCharacterEdit Then
@@ -218,7 +218,7 @@ Partial Public Class OptionDialog
 		End If
 	End Sub
 
-	Private Sub MenuMyCharacterRemove_Click(sender As Object, e As EventArgs) Handles MenuMyCharacterRemove.Click, MenuFriendCharacterRemove.Click, MenuPartnerCharacterRemove.Click
+	Private Sub MenuCharacterRemove_Click(sender As Object, e As EventArgs) Handles MenuMyCharacterRemove.Click, MenuFriendCharacterRemove.Click, MenuPartnerCharacterRemove.Click
 		If sender Is MenuMyCharacterRemove Then
 			RemoveCharacter(ListMyCharacter)
 		ElseIf sender Is MenuFriendCharacterRemove Then
@@ -228,7 +228,7 @@ Partial Public Class OptionDialog
 		End If
 	End Sub
 
-	Private Sub MenuMyCharacterAdd_Click(sender As Object, e As EventArgs) Handles MenuMyCharacterAdd.Click, MenuFriendCharacterAdd.Click, MenuPartnerCharacterAdd.Click
+	Private Sub MenuCharacterAdd_Click(sender As Object, e As EventArgs) Handles MenuMyCharacterAdd.Click, MenuFriendCharacterAdd.Click, MenuPartnerCharacterAdd.Click
 		If sender Is MenuMyCharacterAdd Then
 			AddCharacter(ListMyCharacter)
 		ElseIf sender Is MenuFriendCharacterAdd Then
@@ -244,10 +244,10 @@ Partial Public Class OptionDialog
 	''' Tag must hold a KeyValuePair(Of Character, TalkTaskParameter).
 	''' </summary>
 	Private Function ValidateDuplicateCharacter(c As Character, ignore As ListViewItem) As Boolean
-		For Each i In ListTalkTaskParameter.Items
-			If i Is ignore Then Continue For
+		For Each item As ListViewItem In ListTalkTaskParameter.Items
+			If item Is ignore Then Continue For
 
-			If c.NearlyEquals(DirectCast(i.tag, KeyValuePair(Of Character, TalkTaskParameter)).Key) Then
+			If c.NearlyEquals(DirectCast(item.Tag, KeyValuePair(Of Character, TalkTaskParameter)).Key) Then
 				Return False
 			End If
 		Next

@@ -25,8 +25,8 @@ Public Class TalkTaskParameterDialog
 
         TestBouyomi = New FNF.Utility.BouyomiChanClient
 
-        Dim c As KeyValuePair(Of Character, TalkTaskParameter)
-        c = Me.KeyValuePair
+        Dim pair As KeyValuePair(Of Character, TalkTaskParameter)
+        pair = Me.KeyValuePair
 
         Dim types As New ArrayList
         For Each n As FNF.Utility.VoiceType In [Enum].GetValues(GetType(FNF.Utility.VoiceType))
@@ -43,39 +43,39 @@ Public Class TalkTaskParameterDialog
         ' against the list.
         Me.ComboBoxType.DataSource = types
 
-        Me.TextName.Text = c.Key.Name
-        Me.TextId.Text = c.Key.ID
+        Me.TextName.Text = pair.Key.Name
+        Me.TextId.Text = pair.Key.ID
 
-        If c.Value.vType = FNF.Utility.VoiceType.Default Then
+        If pair.Value.vType = FNF.Utility.VoiceType.Default Then
             Me.CheckDefaultType.Checked = True
         Else
             Me.CheckDefaultType.Checked = False
-            Me.ComboBoxType.SelectedValue = c.Value.vType
+            Me.ComboBoxType.SelectedValue = pair.Value.vType
         End If
 
         ' -1 means "use the speech program's setting", the same value
         ' CreateTalkTaskParameterFromForm writes back.
-        If c.Value.iVolume = -1 Then
+        If pair.Value.iVolume = -1 Then
             Me.CheckDefaultVolume.Checked = True
         Else
             Me.CheckDefaultVolume.Checked = False
             ' TrackBar.Value throws if the stored value lies outside the bar's range: 0–100 for
             ' volume, 50–200 for speed and tone.
-            Me.TrackBarVolume.Value = c.Value.iVolume
+            Me.TrackBarVolume.Value = pair.Value.iVolume
         End If
 
-        If c.Value.iSpeed = -1 Then
+        If pair.Value.iSpeed = -1 Then
             Me.CheckDefaultSpeed.Checked = True
         Else
             Me.CheckDefaultSpeed.Checked = False
-            Me.TrackBarSpeed.Value = c.Value.iSpeed
+            Me.TrackBarSpeed.Value = pair.Value.iSpeed
         End If
 
-        If c.Value.iTone = -1 Then
+        If pair.Value.iTone = -1 Then
             Me.CheckDefaultTone.Checked = True
         Else
             Me.CheckDefaultTone.Checked = False
-            Me.TrackBarTone.Value = c.Value.iTone
+            Me.TrackBarTone.Value = pair.Value.iTone
         End If
 
         ' Setting TrackBar.Value in code does not raise Scroll, so the value labels are refreshed
