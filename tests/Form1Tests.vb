@@ -4,7 +4,7 @@ Imports System.Reflection
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The jobs through the main window, as the program joins them: a shown Form1 over an install dir
+''' The main window's work, as the program joins it: a shown Form1 over an install dir
 ''' in a temp folder, driven through its controls.
 ''' </summary>
 Public Class Form1Tests
